@@ -2,10 +2,9 @@ Public Class Form19
 
     '原材料 1 から 20 の欄に、原材料と自家製原材料の名前を読み込む
     Private Sub Form19_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim names As New List(Of String)(ReadNames("原材料.txt"))
-        names.AddRange(ReadNames("自家製原材料.txt"))
+        Dim names() As String = ReadNames("原材料.txt").Concat(ReadNames("自家製原材料.txt")).ToArray()
         For n As Integer = 1 To 20
-            CType(Controls("ComboBox" & n), ComboBox).Items.AddRange(names.ToArray())
+            CType(Controls("ComboBox" & n), ComboBox).Items.AddRange(names)
         Next
     End Sub
 
