@@ -58,8 +58,8 @@ Public Class Form21
         検索用の元文字列 = 検索用の元文字列.Replace("邉", "辺")
 
         Dim Counter As Integer = 0
-        Dim stringVariable02 As String = ""
-        Dim stringVariable03 As String = ""
+        Dim 原材料名 As String = ""
+        Dim 見つかった As String = ""
 
         ' This tests the raw text, so input made only of spaces passes and is searched.
         If TextBox1.Text = "" Then
@@ -69,15 +69,15 @@ Public Class Form21
 
         ' This loop only counts the items for the last-item check. Every item must be a String,
         ' because For Each casts each one to the String loop variable.
-        For Each stringVariable02 In Form19.ComboBox1.Items
+        For Each 原材料名 In Form19.ComboBox1.Items
             Counter += 1
         Next
         Dim Counter2 As Integer = 0
         ' Candidates always come from Form19.ComboBox1.Items, whichever field TextBox2 names.
-        For Each stringVariable02 In Form19.ComboBox1.Items
+        For Each 原材料名 In Form19.ComboBox1.Items
 
             '頭を全角統一にして検索
-            照合元 = fKanaHan2Zen(stringVariable02)
+            照合元 = fKanaHan2Zen(原材料名)
             照合元 = 照合元.Replace("斎", "斉")
             照合元 = 照合元.Replace("齋", "斉")
             照合元 = 照合元.Replace("齊", "斉")
@@ -89,8 +89,8 @@ Public Class Form21
             Counter2 += 1
             ' Reset on every item. A match answered No or Cancel either leaves the sub or moves
             ' on, so after the loop this is "yes" only when the user pressed Yes, and
-            ' stringVariable02 then holds that item.
-            stringVariable03 = ""
+            ' 原材料名 then holds that item.
+            見つかった = ""
             ' The keyword and each item get the same width and variant-kanji folding first, so an
             ' item spelled with 邊 matches a keyword typed with 辺. The options also ignore case,
             ' diacritics, symbols and spaces, hiragana versus katakana, and width.
@@ -101,15 +101,15 @@ Public Class Form21
                        System.Globalization.CompareOptions.IgnoreKanaType Or
                        System.Globalization.CompareOptions.IgnoreWidth) <> -1 Then
                 '「見つかりました」というダイアログを表示する
-                stringVariable03 = "yes"
+                見つかった = "yes"
 
-                Dim msgResult As MsgBoxResult = MsgBox("[" & stringVariable02 & "]が見つかりました。この原材料を入力しますか？" & vbCrLf & vbCrLf &
-                       "[" & stringVariable02 & "]を入力する場合は[はい]をクリックしてください。" & vbCrLf &
+                Dim msgResult As MsgBoxResult = MsgBox("[" & 原材料名 & "]が見つかりました。この原材料を入力しますか？" & vbCrLf & vbCrLf &
+                       "[" & 原材料名 & "]を入力する場合は[はい]をクリックしてください。" & vbCrLf &
                        "次の原材料を検索する場合は[いいえ]をクリックしてください。" & vbCrLf &
                        "検索を中止する場合は[キャンセルをクリックしてください。",
                        MsgBoxStyle.YesNoCancel, "検索結果")
 
-                ' Exit For leaves stringVariable02 on the accepted item for the assignment below.
+                ' Exit For leaves 原材料名 on the accepted item for the assignment below.
                 If msgResult = MsgBoxResult.Yes Then
                 Exit For
 
@@ -132,8 +132,8 @@ Public Class Form21
         ' ComboBox20 in order; for example, "41" fills ComboBox3. Any other text writes nothing
         ' and shows no message.
         If TextBox2.Text = "39" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox1.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox1.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -141,8 +141,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "40" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox2.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox2.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -150,8 +150,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "41" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox3.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox3.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -159,8 +159,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "42" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox4.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox4.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -168,8 +168,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "43" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox5.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox5.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -177,8 +177,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "44" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox6.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox6.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -186,8 +186,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "45" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox7.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox7.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -195,8 +195,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "46" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox8.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox8.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -204,8 +204,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "47" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox9.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox9.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -213,8 +213,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "48" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox10.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox10.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -222,8 +222,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "49" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox11.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox11.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -231,8 +231,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "50" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox12.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox12.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -240,8 +240,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "51" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox13.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox13.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -249,8 +249,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "52" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox14.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox14.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -258,8 +258,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "53" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox15.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox15.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -267,8 +267,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "54" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox16.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox16.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -276,8 +276,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "55" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox17.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox17.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -285,8 +285,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "56" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox18.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox18.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -294,8 +294,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "57" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox19.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox19.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -303,8 +303,8 @@ Public Class Form21
         End If
 
         If TextBox2.Text = "58" Then
-            If stringVariable03 = "yes" Then
-                Form19.ComboBox20.SelectedItem = stringVariable02
+            If 見つかった = "yes" Then
+                Form19.ComboBox20.SelectedItem = 原材料名
             Else
                 MsgBox("見つかりませんでした。", MsgBoxStyle.Information, "お知らせ")
                 Exit Sub
@@ -336,14 +336,14 @@ Public Class Form21
         検索用の元文字列 = 検索用の元文字列.Replace("邊", "辺")
         検索用の元文字列 = 検索用の元文字列.Replace("邉", "辺")
 
-        Dim stringVariable03 As String = ""
-        Dim stringVariable02 As String = ""
+        Dim 見つかった As String = ""
+        Dim 原材料名 As String = ""
 
         ' Unlike Button1, this lists every match from Form19.ComboBox3.Items without asking, using
         ' the same folding on the keyword and on each item.
-        For Each stringVariable02 In Form19.ComboBox3.Items
+        For Each 原材料名 In Form19.ComboBox3.Items
             '頭を全角統一にして検索
-            照合元 = fKanaHan2Zen(stringVariable02)
+            照合元 = fKanaHan2Zen(原材料名)
             照合元 = 照合元.Replace("樂", "楽")
             照合元 = 照合元.Replace("齊", "斉")
             照合元 = 照合元.Replace("斎", "斉")
@@ -357,13 +357,13 @@ Public Class Form21
                        System.Globalization.CompareOptions.IgnoreSymbols Or
                        System.Globalization.CompareOptions.IgnoreKanaType Or
                        System.Globalization.CompareOptions.IgnoreWidth) <> -1 Then
-                TreeView1.Nodes.Add(stringVariable02)
-                stringVariable03 = "yes"
+                TreeView1.Nodes.Add(原材料名)
+                見つかった = "yes"
             End If
         Next
 
         ' A placeholder node makes an empty result visible. Its text is not an item name.
-        If stringVariable03 = "" Then
+        If 見つかった = "" Then
             TreeView1.Nodes.Add("該当するデータがありません。")
         End If
 
