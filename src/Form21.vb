@@ -13,7 +13,7 @@ Public Class Form21
         ' same characters as the 161 to 223 test below.
         If myString Like "*[｡-ﾟ]*" Then
             For i As Integer = 0 To myString.Length - 1
-                TEMP = CType(myString(i), String)
+                TEMP = myString(i)
                 AnsiCode = Asc(TEMP)
                 ' Asc uses the system ANSI code page. On a Japanese Shift-JIS system, half-width
                 ' katakana and their punctuation and sound marks are the single bytes 161 to 223.
