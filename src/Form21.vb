@@ -111,7 +111,7 @@ Public Class Form21
 
                 ' Exit For leaves 原材料名 on the accepted item for the assignment below.
                 If msgResult = MsgBoxResult.Yes Then
-                Exit For
+                    Exit For
 
                 ElseIf msgResult = MsgBoxResult.No Then
                     ' Counter holds the item count, so Counter = Counter2 means No was pressed on
